@@ -15,6 +15,7 @@ Public Class frmMain
 
     Private _boxes(,) As TextBox '// All text boxes
     Private _tooltips(,) As ToolTip
+    Private _foreColors(MAX_VOLTORB, MAX_VOLTORB) As Color '// Tile text colours, applied in CheckBombWorker_RunWorkerCompleted
 
     Private _coins_row() As TextBox
     Private _voltorb_row() As TextBox
@@ -119,7 +120,8 @@ Public Class frmMain
 
 #Region "Main Calculation"
     Private Sub btnCalculate_Click(sender As Object, e As EventArgs) Handles btnCalculate.Click
-        If Not ValidateTextboxes() Then
+        ' The hazard check of the last set must end first: UpdateTextbox restarts it.
+        If CheckBombWorker.IsBusy OrElse Not ValidateTextboxes() Then
             Exit Sub
         End If
 
@@ -163,12 +165,11 @@ Public Class frmMain
                 Dim coin As Integer = 0
                 Dim voltorb As Integer = 0
 
-                ' TryParse leaves 0 when the text is not a number, so a blank coin box fails the
-                ' lower bound below unless the line is all hazards.
-                Int32.TryParse(toValidate(j).Text, coin)
-                Int32.TryParse(toValidateAgainst(j).Text, voltorb)
+                ' A box that is not a whole number counts as -1, which fails the checks below.
+                If Not Int32.TryParse(toValidate(j).Text, coin) Then coin = -1
+                If Not Int32.TryParse(toValidateAgainst(j).Text, voltorb) Then voltorb = -1
 
-                If voltorb > MAX_VOLTORB Then
+                If voltorb > MAX_VOLTORB OrElse voltorb < 0 Then
                     MsgBox("Please check voltorb value.", MsgBoxStyle.Exclamation, "Voltorb")
                     toValidateAgainst(j).Focus()
                     ValidateTextboxes = False
@@ -221,7 +222,7 @@ Public Class frmMain
     End Sub
 
     Private Sub btnUpdate_Click(sender As Object, e As EventArgs) Handles btnUpdate.Click
-        If Not IsNumeric(txtValue.Text) OrElse Integer.Parse(txtValue.Text) > 3 OrElse Integer.Parse(txtValue.Text) < 0 Then
+        If Not Integer.TryParse(txtValue.Text, Nothing) OrElse Integer.Parse(txtValue.Text) > 3 OrElse Integer.Parse(txtValue.Text) < 0 Then
             MsgBox("Please verify your value.")
             txtValue.Focus()
             txtValue.SelectAll()
@@ -422,6 +423,13 @@ CALCULATION_END:
     Private Sub CalculateWorker_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles CalculateWorker.RunWorkerCompleted
         btnCalculate.Enabled = True
         btnStop.Enabled = False
+        ' A failed search shows its error, not the boards of an earlier search.
+        If e.Error IsNot Nothing Then
+            _possibilities = Nothing
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical, "Error")
+            lblStatus.Text = "None."
+            Exit Sub
+        End If
         ' UpdateTextbox handles both Nothing (the user declined) and an empty list.
         UpdateTextbox()
     End Sub
@@ -433,8 +441,9 @@ CALCULATION_END:
 
 #Region "Update Textbox Value"
     Private Sub ExportToUpdate(sender As Object, e As System.EventArgs)
-        ' Tile clicks are ignored until a search has produced at least one board.
-        If _possibilities Is Nothing OrElse _possibilities.Count <= 0 Then
+        ' Tile clicks are ignored until a search has produced at least one board, and while its
+        ' hazard check runs.
+        If _possibilities Is Nothing OrElse _possibilities.Count <= 0 OrElse CheckBombWorker.IsBusy Then
             Exit Sub
         End If
 
@@ -466,16 +475,16 @@ CALCULATION_END:
                 Dim volvo As Long = 0
 
                 ' Black stays only if no remaining board has a hazard on this tile.
-                _boxes(row, box).ForeColor = Color.Black
+                _foreColors(row, box) = Color.Black
                 For Each item As String() In _possibilities
                     If item(row)(box).ToString() = "0" Then
                         volvo += 1
-                        _boxes(row, box).ForeColor = Color.Yellow
+                        _foreColors(row, box) = Color.Yellow
                     End If
                 Next
 
                 ' For example, a hazard here in 3 of 8 boards gives "37.5% is Voltorb." The text
-                ' is parked in Tag and applied to the tile later, in RunWorkerCompleted.
+                ' is parked in Tag and applied to the tile later, with the colour, in RunWorkerCompleted.
                 _tooltips(row, box).Tag = Math.Round(volvo / _possibilities.Count * 100, 2).ToString() & "% is Voltorb."
             Next
         Next
@@ -488,6 +497,7 @@ CALCULATION_END:
         For i = 0 To MAX_VOLTORB - 1
             For j = 0 To MAX_VOLTORB - 1
                 _tooltips(i, j).SetToolTip(_boxes(i, j), _tooltips(i, j).Tag)
+                _boxes(i, j).ForeColor = _foreColors(i, j)
             Next
         Next
 

@@ -45,6 +45,7 @@ Public Class FormTests
                      Catch ex As Exception
                          failure = ex
                      Finally
+                         Control.CheckForIllegalCrossThreadCalls = False
                          If _form.CalculateWorker.IsBusy Then
                              _form.btnStop.PerformClick()
                              WaitFor(Function() Not _form.CalculateWorker.IsBusy)
@@ -192,12 +193,20 @@ Public Class FormTests
                    Box("txtVoltorb_R_2").Text = "6"
                    _form.btnCalculate.PerformClick()
                    Assert.Same(Box("txtVoltorb_R_2"), _form.ActiveControl)
-                   Assert.Equal({"Coins", "Voltorb"}, _titles)
+                   Box("txtVoltorb_R_2").Text = ""
+                   _form.btnCalculate.PerformClick()
+                   Assert.Same(Box("txtVoltorb_R_2"), _form.ActiveControl)
+                   Box("txtVoltorb_R_2").Text = "0"
+                   Box("txtCoin_R_1").Text = ""
+                   Box("txtVoltorb_R_1").Text = "5"
+                   _form.btnCalculate.PerformClick()
+                   Assert.Same(Box("txtCoin_R_1"), _form.ActiveControl)
+                   Assert.Equal({"Coins", "Voltorb", "Voltorb", "Coins"}, _titles)
                    Assert.False(_form.CalculateWorker.IsBusy)
 
                    Run(SmallClues, DialogResult.No)
                    WaitFor(Function() _form.lblStatus.Text = "None.")
-                   Assert.Equal("Continue?", _titles(2))
+                   Assert.Equal("Continue?", _titles(4))
                    Assert.Equal("", Tile(1, 1).Text)
                End Sub)
     End Sub
@@ -223,7 +232,14 @@ Public Class FormTests
                    Assert.True(_form.grpUpdate.Enabled)
                    Assert.Equal({"3", "2", "2"}, {_form.txtRow.Text, _form.txtCol.Text, _form.txtValue.Text})
                    _form.txtValue.Text = "0"
+                   ' As under a debugger: a control touched from the hazard check's thread throws.
+                   Control.CheckForIllegalCrossThreadCalls = True
                    _form.btnUpdate.PerformClick()
+                   ' The hazard check has started and runs until the form's thread is free again.
+                   ClickTile(3, 2)
+                   Assert.False(_form.grpUpdate.Enabled)
+                   _form.btnCalculate.PerformClick()
+                   Assert.False(_form.CalculateWorker.IsBusy)
                    WaitForBoards()
                    Assert.Equal(1, Count())
                    Assert.Equal("11111 11111 20111 12110 11111", Shown())
@@ -240,11 +256,14 @@ Public Class FormTests
                    _form.txtValue.Text = "4"
                    _form.btnUpdate.PerformClick()
                    Assert.Equal(2, _titles.Count)
+                   _form.txtValue.Text = "1.5"
+                   _form.btnUpdate.PerformClick()
+                   Assert.Equal(3, _titles.Count)
                    Assert.True(_form.grpUpdate.Enabled)
 
                    _form.txtValue.Text = "3"
                    _form.btnUpdate.PerformClick()
-                   Assert.Equal(3, _titles.Count)
+                   Assert.Equal(4, _titles.Count)
                    Assert.Equal(2, Count())
                    Assert.Equal("11111 11111 12110 20111 11111", Shown())
                    ClickTile(1, 1)
