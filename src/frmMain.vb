@@ -441,9 +441,9 @@ CALCULATION_END:
 
 #Region "Update Textbox Value"
     Private Sub ExportToUpdate(sender As Object, e As System.EventArgs)
-        ' Tile clicks are ignored until a search has produced at least one board, and while its
-        ' hazard check runs.
-        If _possibilities Is Nothing OrElse _possibilities.Count <= 0 OrElse CheckBombWorker.IsBusy Then
+        ' Tile clicks are ignored until a search has produced at least one board, and while a
+        ' search or its hazard check runs.
+        If _possibilities Is Nothing OrElse _possibilities.Count <= 0 OrElse CalculateWorker.IsBusy OrElse CheckBombWorker.IsBusy Then
             Exit Sub
         End If
 

@@ -268,6 +268,11 @@ Public Class FormTests
                    Assert.Equal("11111 11111 12110 20111 11111", Shown())
                    ClickTile(1, 1)
                    Assert.True(_form.grpUpdate.Enabled)
+
+                   ' A tile click while a new search runs leaves Update off: the search's end starts the hazard check.
+                   Run(SmallClues, DialogResult.No)
+                   ClickTile(1, 1)
+                   Assert.False(_form.grpUpdate.Enabled)
                End Sub)
     End Sub
 
