@@ -472,20 +472,20 @@ CALCULATION_END:
             For box = 0 To MAX_VOLTORB - 1
                 ' For example, row 1 box 2 reports (1*5+2+1)/25*100 = 32.
                 CheckBombWorker.ReportProgress((row * 5 + box + 1) / 25 * 100)
-                Dim volvo As Long = 0
+                Dim voltorbCount As Long = 0
 
                 ' Black stays only if no remaining board has a hazard on this tile.
                 _foreColors(row, box) = Color.Black
                 For Each item As String() In _possibilities
                     If item(row)(box).ToString() = "0" Then
-                        volvo += 1
+                        voltorbCount += 1
                         _foreColors(row, box) = Color.Yellow
                     End If
                 Next
 
                 ' For example, a hazard here in 3 of 8 boards gives "37.5% is Voltorb." The text
                 ' is parked in Tag and applied to the tile later, with the colour, in RunWorkerCompleted.
-                _tooltips(row, box).Tag = Math.Round(volvo / _possibilities.Count * 100, 2).ToString() & "% is Voltorb."
+                _tooltips(row, box).Tag = Math.Round(voltorbCount / _possibilities.Count * 100, 2).ToString() & "% is Voltorb."
             Next
         Next
     End Sub
