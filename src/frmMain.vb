@@ -222,7 +222,7 @@ Public Class frmMain
     End Sub
 
     Private Sub btnUpdate_Click(sender As Object, e As EventArgs) Handles btnUpdate.Click
-        If Not Integer.TryParse(txtValue.Text, Nothing) OrElse Integer.Parse(txtValue.Text) > 3 OrElse Integer.Parse(txtValue.Text) < 0 Then
+        If Not Integer.TryParse(txtValue.Text, Nothing) OrElse Integer.Parse(txtValue.Text) > MAX_COIN_PER_BOX OrElse Integer.Parse(txtValue.Text) < 0 Then
             MsgBox("Please verify your value.")
             txtValue.Focus()
             txtValue.SelectAll()
@@ -471,7 +471,7 @@ CALCULATION_END:
         For row = 0 To MAX_VOLTORB - 1
             For box = 0 To MAX_VOLTORB - 1
                 ' For example, row 1 box 2 reports (1*5+2+1)/25*100 = 32.
-                CheckBombWorker.ReportProgress((row * 5 + box + 1) / 25 * 100)
+                CheckBombWorker.ReportProgress((row * MAX_VOLTORB + box + 1) / 25 * 100)
                 Dim voltorbCount As Long = 0
 
                 ' Black stays only if no remaining board has a hazard on this tile.
