@@ -240,10 +240,8 @@ Public Class frmMain
         Dim col As Integer = Integer.Parse(txtCol.Text)
         Dim value As Integer = Integer.Parse(txtValue.Text)
         Dim newList As New List(Of String())
-        Dim current As Integer
         For Each x As String() In _possibilities
-            current = Integer.Parse(x(row - 1)(col - 1).ToString())
-            If current = value Then
+            If Integer.Parse(x(row - 1)(col - 1).ToString()) = value Then
                 newList.Add(x)
             End If
         Next
@@ -391,12 +389,11 @@ Public Class frmMain
                             Next
 
                             '// Match set, insert into list
-                            Dim crit_sect As String()
                             ' result is reused by the following iterations, so a copy is stored
                             ' rather than the array itself.
-                            crit_sect = New String(MAX_VOLTORB) {}
-                            Array.Copy(result, crit_sect, MAX_VOLTORB)
-                            possibility.Add(crit_sect)
+                            Dim resultCopy As String() = New String(MAX_VOLTORB) {}
+                            Array.Copy(result, resultCopy, MAX_VOLTORB)
+                            possibility.Add(resultCopy)
 
 ' Target for a failed column check, which falls through to the next fifth-row combination.
 CONTINUE_MAIN_LOOP:
